@@ -1,5 +1,5 @@
 Public Class Form1
-    Dim fullappname As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase
+    Dim fullappname As String = New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath
     Dim fullappPath As String = System.IO.Path.GetDirectoryName(fullappname)
 
     ''' <summary>
@@ -1595,7 +1595,7 @@ exit_sub:
     Private Function CreateBitmapFromFile(ByVal g As Graphics, ByVal FILE_NAME As String)
         ' create a new Bitmap object from a file
         Try
-            Return New Bitmap(FILE_NAME)
+            Return New Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(FILE_NAME)))
         Catch ex As Exception
             Return Nothing
         End Try
