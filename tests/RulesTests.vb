@@ -51,7 +51,7 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub PassNeedsTheEntryMinimumUntilThePlayerHasEntered()
+    Public Sub PassBelowTheEntryMinimumIsRefused()
         Start(3)
         Game.btnRoll.PerformClick()
         SetDice("5,2,2,3,4,6")

@@ -27,15 +27,18 @@ Public Class ScreensTests
                        seen.Add(o.chk3Farkle.Checked)
                        o.cbx6Kind.Text = "1000"
                        o.cbx4Kind.Text = "None"
+                       o.cbx5Kind.Text = "2000"
                        o.cbxStartGame.Text = "0"
                        o.txtP3.Text = "Cy"
                    End Sub)
         Assert.Equal({False, False, True, True, True, False, False, True, True, False, True}, seen)
         Assert.Equal("1000", threePair)
         Assert.Equal("0 points needed to enter game.", Game.lblEntryNote.Text)
-        Assert.Equal({"None", "1000"}, {Game.lbl4x.Text, Game.lbl6x.Text})
+        Assert.Equal({"None", "2000", "1000"}, {Game.lbl4x.Text, Game.lbl5x.Text, Game.lbl6x.Text})
         SetDice("2,2,2,2,2,2")
         Assert.Equal("1000", Game.lblRollValue.Text)
+        SetDice("3,3,3,3,3,2")
+        Assert.Equal("2000", Game.lblRollValue.Text)
         Dim opt() As String = File.ReadAllLines(Path.Combine(Folder, "opt.txt"))
         Assert.Equal("3,True", opt(2))
         RollAs("2,3,4,6,2,3")
