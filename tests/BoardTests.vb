@@ -5,8 +5,6 @@
 Public Class BoardTests
     Inherits GameTest
 
-    Const Farkle As String = "2,3,4,6,2,3"
-
     <Fact>
     Public Sub StartOpensTheBoard()
         Start()

@@ -9,6 +9,8 @@ Imports System.Reflection
 Public MustInherit Class GameTest
     Implements IDisposable
 
+    ''' <summary>Dice that score nothing.</summary>
+    Protected Const Farkle As String = "2,3,4,6,2,3"
     Protected Shared ReadOnly Folder As String = Path.GetDirectoryName(New Uri(GetType(Form1).Assembly.CodeBase).LocalPath)
     Protected Game As Form1
     Protected Messages As New List(Of String)

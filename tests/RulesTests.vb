@@ -5,8 +5,6 @@
 Public Class RulesTests
     Inherits GameTest
 
-    Const Farkle As String = "2,3,4,6,2,3"
-
     <Theory>
     <InlineData("1,5,2,2,3,4", 150)>
     <InlineData("4,4,4,2,3,6", 400)>

@@ -41,9 +41,9 @@ Public Class ScreensTests
         Assert.Equal("2000", Game.lblRollValue.Text)
         Dim opt() As String = File.ReadAllLines(Path.Combine(Folder, "opt.txt"))
         Assert.Equal("3,True", opt(2))
-        RollAs("2,3,4,6,2,3")
-        SetDice("2,3,4,6,2,3")
-        SetDice("2,3,4,6,2,3")
+        RollAs(Farkle)
+        SetDice(Farkle)
+        SetDice(Farkle)
         Assert.Equal("Cy FARKLED!", Messages.Last)
     End Sub
 
