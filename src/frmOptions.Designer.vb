@@ -546,6 +546,7 @@ Partial Public Class frmOptions
         '
         'btnClose
         '
+        Me.btnClose.BackColor = System.Drawing.SystemColors.Control
         Me.btnClose.Location = New System.Drawing.Point(200, 0)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(40, 26)
@@ -554,6 +555,7 @@ Partial Public Class frmOptions
         '
         'btnSIP
         '
+        Me.btnSIP.BackColor = System.Drawing.SystemColors.Control
         Me.btnSIP.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular)
         Me.btnSIP.Location = New System.Drawing.Point(0, 0)
         Me.btnSIP.Name = "btnSIP"
