@@ -1031,7 +1031,7 @@ exit_sub:
                 End If
             Next
 
-        ElseIf DieCount = 10 Then
+        ElseIf DieCount = 10 And scSixOfAKind > 0 Then
             'six of a kind X's
             For n As Integer = 1 To 6
                 If DiceScore(n, 0) = (n * 6) Then

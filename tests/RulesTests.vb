@@ -23,6 +23,15 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub SixOfAKindSetToNoneLeavesTheSinglesToScore()
+        Start()
+        SetOptions(Sub(o) o.cbx6Kind.Text = "None")
+        SetDice("1,1,1,1,1,1")
+        Assert.Empty(Messages)
+        Assert.Equal("100", Game.lblRollValue.Text)
+    End Sub
+
+    <Fact>
     Public Sub HoldsThatDoNotScoreAreRefused()
         Start()
         RollAs("1,2,3,3,4,6")
