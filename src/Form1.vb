@@ -842,11 +842,12 @@ exit_sub:
     Private Function LoadSaveGame() As Boolean
         If System.IO.File.Exists(SaveFile) Then
             'SAVE Read
+            Dim sr As System.IO.StreamReader = Nothing
             Try
 
                 Dim i As Integer
 
-                Dim sr As New System.IO.StreamReader(SaveFile)
+                sr = New System.IO.StreamReader(SaveFile)
                 Dim strData As String
                 Dim sArray() As String
                 strData = sr.ReadLine
@@ -904,7 +905,7 @@ exit_sub:
                 Return True
 
             Catch ex As Exception
-
+                If sr IsNot Nothing Then sr.Close()
                 Return False
             End Try
         Else

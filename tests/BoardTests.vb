@@ -114,6 +114,13 @@ Public Class BoardTests
     Public Sub BrokenFilesGiveTheDefaultsAndANewGame()
         File.WriteAllLines(Path.Combine(Folder, "opt.txt"), {"Ann,Bob,Cy,Di,", "yes,no,", "2,True"})
         File.WriteAllLines(Path.Combine(Folder, "sav0.txt"), {"100,200,0,0,", "x"})
+        ' A board that cannot read the save must let go of it; collecting first keeps the
+        ' garbage collector from closing a forgotten reader during the check.
+        GC.Collect()
+        Using first As New Form1
+            first.Show()
+            File.Open(Path.Combine(Folder, "sav0.txt"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+        End Using
         Start()
         SetDice(Farkle)
         Assert.Equal({"Player 1 FARKLED!"}, Messages)
