@@ -83,7 +83,6 @@ Partial Public Class frmOptions
         If Not bolSIPOn Then
             SipShowIM(SIPF_ON)
             strSIP = "Hide" & strSIP
-            btnSIP.Visible = False
         Else
             SipShowIM(SIPF_OFF)
             strSIP = "Show" & strSIP

@@ -48,17 +48,16 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
-    Public Sub ShowKeyboardAsksTheDeviceAndHidesItsButton()
+    Public Sub ShowKeyboardAsksTheDeviceAndThenOffersToHideIt()
         Start()
-        Dim shown As Boolean = True
-        Dim text As String = ""
+        Dim seen As New List(Of String)
         SetOptions(Sub(o)
                        o.btnSIP.PerformClick()
-                       shown = o.btnSIP.Visible
-                       text = o.btnSIP.Text
+                       seen.AddRange({CStr(o.btnSIP.Visible), o.btnSIP.Text})
+                       o.btnSIP.PerformClick()
+                       seen.Add(o.btnSIP.Text)
                    End Sub)
-        Assert.False(shown)
-        Assert.Equal("Hide Keyboard", text)
+        Assert.Equal({"True", "Hide Keyboard", "Show Keyboard"}, seen)
     End Sub
 
     <Fact>
