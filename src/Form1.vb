@@ -243,6 +243,10 @@ Public Class Form1
         'FILL BOTTOM RIGHT CORNER
         frmGraphics.FillEllipse(BKBrush, (x1 - 2 * r) - 1, y1 - (2 * r) - 1, 2 * r, 2 * r)
 
+        pen.Dispose()
+        penBlack.Dispose()
+        BKBrush.Dispose()
+        frmGraphics.Dispose()
     End Sub
 
     ''' <summary>
@@ -331,6 +335,9 @@ exit_sub:
         DrawFillet("tr", x1Out, yOut, rOut, BKcolor, Filletcolor)
         DrawFillet("tl", xOut, yOut, rOut, BKcolor, Filletcolor)
 
+        pen.Dispose()
+        BKBrush.Dispose()
+        frmGraphics.Dispose()
     End Sub
 
     Private Sub MakeButton(ByVal btn As Button, ByVal ButtonName As String, ByVal ShowBtnTxt As Boolean, ByVal btnClick As System.EventHandler)

@@ -47,6 +47,7 @@ Public Class cMsgBox
             Case MsgStyle.Exclamation
                 FormBackColor = Drawing.Color.Blue
                 TextColor = Drawing.Color.White
+                ButtonBackColor = Drawing.Color.DarkViolet
             Case MsgStyle.Farkle
                 FormBackColor = Drawing.Color.Khaki
                 TextColor = Drawing.Color.Black

@@ -61,6 +61,11 @@ Public Class frmAbout
         g.DrawString("Version: 2.1 WM5 - 03/18/2007", oFont, oBrush8, 16 * Sx, 96 * Sx)
         g.DrawString("FREEWARE", oFont9, oBrush8, 77 * Sx, 120 * Sx)
         g.DrawString("A QuabeRa Product", oFont8, oBrush8, 77 * Sx, 132 * Sx)
+
+        For Each used As IDisposable In New IDisposable() {Outline, oFont9, oFont8, oFont, oFont18, oBrush9, oBrush8}
+            used.Dispose()
+        Next
+        g.Dispose()
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
