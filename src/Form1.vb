@@ -97,14 +97,10 @@ Public Class Form1
         Dim GameBackBrush As New SolidBrush(GameBackColor)
         Dim BlackBrush As New SolidBrush(Color.Black)
         Dim LiteBlueBrush As New SolidBrush(Color.FromArgb(192, 255, 255))
-        Dim YellowBrush As New SolidBrush(Color.Yellow)
         Dim Font As New Font("Arial", 9.0, FontStyle.Regular)
-        'Lg_font is for scoring values
-        Dim Lg_Font As New Font("Arial", 16.0, FontStyle.Italic)
         'Sm_font for readability of score labels
         Dim Sm_font As New Font("Arial", 6.75, FontStyle.Regular)
         Dim i, y, x, looplen As Integer
-        Dim pen As Pen
 
         Dim ih As Integer
 
@@ -114,7 +110,6 @@ Public Class Form1
         y = 24 : x = 30
 
         'Draw background
-        pen = New Pen(Color.Red)
         Dim penBlack As New Pen(Color.Black)
         frmGraphics.FillRectangle(GameBackBrush, 0, 0, Me.Width * sf, Me.Height * sf)
 
@@ -157,23 +152,13 @@ Public Class Form1
     End Sub
     Private Sub DrawScores()
         Dim i, y As Integer
-        Dim pen As Pen
         Dim frmGraphics As Graphics = Me.CreateGraphics
         Dim Sm_font As New Font("Arial", 9.0, FontStyle.Regular)
         Dim BlackBrush As New SolidBrush(Color.Black)
 
         y = 24
-        pen = New Pen(Color.Red)
-        Dim penBlack As New Pen(Color.Black)
-
-
-        Dim sScore As String
-        Dim xOffset As Integer
 
         For i = 1 To intPlayers
-            sScore = CStr(intPlayerScores(i))
-            xOffset = 144 - Len(sScore)
-            Dim brush As New SolidBrush(colorP(i))
             frmGraphics.DrawString(CStr(intPlayerScores(i)), Sm_font, BlackBrush, 100 * sf, (y + 5 + 24 * i) * sf)
             If bol3FarklePenalty = True Then frmGraphics.DrawString(CStr(intPlayerFarkles(i)), Sm_font, BlackBrush, 165 * sf, (y + 5 + 24 * i) * sf)
         Next
@@ -215,8 +200,6 @@ Public Class Form1
         Dim frmGraphics As Graphics = Me.CreateGraphics
         Dim x1 As Integer = x + w
         Dim y1 As Integer = y + h
-        Dim pen As Pen = New Pen(Filletcolor)
-        Dim penBlack As New Pen(Color.Black)
         Dim BKBrush As New SolidBrush(BKColor)
 
         'RECTANGLE
@@ -243,8 +226,6 @@ Public Class Form1
         'FILL BOTTOM RIGHT CORNER
         frmGraphics.FillEllipse(BKBrush, (x1 - 2 * r) - 1, y1 - (2 * r) - 1, 2 * r, 2 * r)
 
-        pen.Dispose()
-        penBlack.Dispose()
         BKBrush.Dispose()
         frmGraphics.Dispose()
     End Sub
@@ -296,7 +277,6 @@ Public Class Form1
 
         Dim brush As New SolidBrush(Filletcolor)
         Dim BKBrush As New SolidBrush(BKcolor)
-        Dim pen As New Pen(Filletcolor)
         'I draw the rectangle to force no background color corner pixels
         frmGraphics.FillRectangle(brush, xrect, yrect, r, r)
         frmGraphics.FillEllipse(BKBrush, xcircle, ycircle, 2 * r, 2 * r)
@@ -327,7 +307,6 @@ exit_sub:
         hOut = hIn + (LineSize * 2)
 
         'All Calls to draw the outline
-        Dim pen As New Pen(Filletcolor)
         Dim BKBrush As New SolidBrush(BKcolor)
         frmGraphics.FillRectangle(BKBrush, xOut, yOut, wOut, hOut)
         DrawFillet("bl", xOut, y1Out, rOut, BKcolor, Filletcolor)
@@ -335,7 +314,6 @@ exit_sub:
         DrawFillet("tr", x1Out, yOut, rOut, BKcolor, Filletcolor)
         DrawFillet("tl", xOut, yOut, rOut, BKcolor, Filletcolor)
 
-        pen.Dispose()
         BKBrush.Dispose()
         frmGraphics.Dispose()
     End Sub
@@ -431,7 +409,7 @@ exit_sub:
         Dim AssemName As String
         Dim sArr() As String
 
-        AssemName = System.Reflection.Assembly.GetExecutingAssembly().FullName.ToString
+        AssemName = System.Reflection.Assembly.GetExecutingAssembly().FullName
         sArr = Split(AssemName, ",")
         resourceName = sArr(0) & ".dice" & Number & ".gif"
 
@@ -460,7 +438,7 @@ exit_sub:
         Dim AssemName As String
         Dim sArr() As String
 
-        AssemName = System.Reflection.Assembly.GetExecutingAssembly().FullName.ToString
+        AssemName = System.Reflection.Assembly.GetExecutingAssembly().FullName
         sArr = Split(AssemName, ",")
         resourceName = sArr(0) & "." & FileName
 
@@ -1698,11 +1676,11 @@ exit_sub:
             Case 0
                 Return "None"
             Case 2
-                Return CStr(2) & strX
+                Return "2" & strX
             Case 4
-                Return CStr(4) & strX
+                Return "4" & strX
             Case 8
-                Return CStr(8) & strX
+                Return "8" & strX
             Case Else
                 Return CStr(Multiplier)
         End Select
@@ -1903,7 +1881,7 @@ exit_sub:
         Dim player As Integer
 
 
-        Dim AIBoldness As Decimal = 0.333333333333333D
+        Dim AIBoldness As Decimal = 1 / 3
 
         ' For a computer player, AnimateDice's own CalcDice call has already held the scoring
         ' dice. So this is the number of dice left after every score is taken, counting dice

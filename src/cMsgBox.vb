@@ -1,5 +1,3 @@
-Imports System.Drawing.Imaging
-Imports System.Runtime.InteropServices
 Imports System.Reflection
 
 Public Class cMsgBox
@@ -21,7 +19,7 @@ Public Class cMsgBox
 
 	End Sub
 
-    Private pBoxStyle As Integer
+    Private pBoxStyle As MsgStyle
     Public Property BoxStyle() As MsgStyle
         Get
             Return pBoxStyle

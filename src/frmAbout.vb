@@ -16,7 +16,7 @@ Public Class frmAbout
         Dim TestStream As System.IO.Stream
 
 
-        AssemName = System.Reflection.Assembly.GetExecutingAssembly.FullName.ToString()
+        AssemName = System.Reflection.Assembly.GetExecutingAssembly.FullName
         ' The text before the first comma of FullName is the simple assembly name; adding
         ' .Image1.jpg must match the embedded resource name exactly.
         ArrayAssemName = Split(AssemName, ",")
