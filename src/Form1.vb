@@ -1886,29 +1886,29 @@ exit_sub:
         ' For a computer player, AnimateDice's own CalcDice call has already held the scoring
         ' dice. So this is the number of dice left after every score is taken, counting dice
         ' banked on earlier rolls as held.
-        Dim DiceHold As Integer = 6 - CountDiceHold() 'Returns the value of how many dice will be rolled. Six - holds = NumDice
+        Dim DiceToRoll As Integer = 6 - CountDiceHold() 'Returns the value of how many dice will be rolled. Six - holds = NumDice
         Dim BigScore As Integer = intPlayerScores(1)
 
         'Make sure you don't pass the current highest score if you think you're going to go over.
         'part of strategy
         Dim currentScore As Integer = intTurnTotal + CalcDice(0)
         ' The CalcDice call just above also holds the scoring dice through AIHoldDice, and those
-        ' are what CalcHOLDDice banks on the next RollDice. BookScore is DiceHold / 3.
-        BookScore = DiceHold * AIBoldness
+        ' are what CalcHOLDDice banks on the next RollDice. BookScore is DiceToRoll / 3.
+        BookScore = DiceToRoll * AIBoldness
 
         ' BigScore covers seats 1 up to the current one only, and later seats are not compared.
         For player = 1 To intPlayerTurn
             If intPlayerScores(player) > BigScore Then BigScore = intPlayerScores(player)
         Next
         'DETERMINE IF YOU SHOULD ROLL
-        If DiceHold = 6 Then
+        If DiceToRoll = 6 Then
             ' Six to roll is the start of a turn, before any die has a value.
             AILogic = "ROLL"
-        ElseIf DiceHold = 0 Then
+        ElseIf DiceToRoll = 0 Then
 
             ' Zero to roll means every die scored, and RollDice then makes all six rollable again.
             AILogic = "ROLL"
-        ElseIf DiceHold > 3 Then
+        ElseIf DiceToRoll > 3 Then
             AILogic = "ROLL"
         ElseIf bolPlayerEntry(intPlayerTurn) = False And currentScore < scStartGame Then
             'If player hasn't ENTERED the game and the current score is less than minimum game entry then ROLL
@@ -1928,7 +1928,7 @@ exit_sub:
             AILogic = "PASS"
         ElseIf currentScore > 1000 Then
             AILogic = "PASS"
-        ElseIf bolResetFarkleCount = False And DiceHold <= 2 Then
+        ElseIf bolResetFarkleCount = False And DiceToRoll <= 2 Then
             AILogic = "PASS"
         ElseIf bolResetFarkleCount = True And intPlayerFarkles(intPlayerTurn) = 2 Then
             AILogic = "PASS"

@@ -13,7 +13,7 @@ Public Class frmAbout
     Private Sub DrawBackground()
         Dim AssemName As String
         Dim ArrayAssemName() As String
-        Dim TestStream As System.IO.Stream
+        Dim ImageStream As System.IO.Stream
 
 
         AssemName = System.Reflection.Assembly.GetExecutingAssembly.FullName
@@ -21,9 +21,9 @@ Public Class frmAbout
         ' .Image1.jpg must match the embedded resource name exactly.
         ArrayAssemName = Split(AssemName, ",")
 
-        TestStream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(ArrayAssemName(0) + ".Image1.jpg")
+        ImageStream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(ArrayAssemName(0) + ".Image1.jpg")
         ' If no resource has that name, the stream is Nothing and the Bitmap constructor fails.
-        backgroundBitmap = New System.Drawing.Bitmap(TestStream)
+        backgroundBitmap = New System.Drawing.Bitmap(ImageStream)
     End Sub
  
     Private Sub frmAbout_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
